@@ -1,0 +1,13 @@
+Option Strict Off
+Option Explicit On
+
+Namespace My
+
+    Partial Friend Class MyApplication
+
+        <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.ValvoVan.frmTableCopy
+        End Sub
+    End Class
+End Namespace
