@@ -129,6 +129,9 @@ Public Class frmTableCopy
                     tblUsers = New dsSourceNORVOVIKArmory.UsersDataTable()
                     daSource.Fill(tblUsers)
                     RowsAffected = tblUsers.Rows.Count()
+
+                Case Else
+                    daSource.Fill(New DataTable())
             End Select
 
             ' Tag holds the format text, so 42 rows gives "Rows Selected 42".
