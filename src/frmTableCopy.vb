@@ -37,8 +37,8 @@ Public Class frmTableCopy
     Private Sub btnTestSourceConn_Click(sender As Object, e As EventArgs) Handles btnTestSourceConn.Click
         Try
             ' Each test builds a new connection object, and later reads use the one from the last
-            ' test.
-            cnSource = New SqlClient.SqlConnection(String.Format(fmt_connection, txtSourceServer.Text, txtSourceDB.Text, txtSourceUserID.Text, txtSourcePW.Text))
+            ' test. The builder quotes each typed value, so a ";" in a password stays part of it.
+            cnSource = New SqlClient.SqlConnection(New SqlClient.SqlConnectionStringBuilder(String.Format(fmt_connection, "", "", "", "")) With {.DataSource = txtSourceServer.Text, .InitialCatalog = txtSourceDB.Text, .UserID = txtSourceUserID.Text, .Password = txtSourcePW.Text}.ConnectionString)
             cnSource.Open()
 
             If cnSource.State = ConnectionState.Open Then
@@ -56,13 +56,17 @@ Public Class frmTableCopy
                 btnGetData.Enabled = False
             End If
         Catch ex As Exception
+            SourcedConnected = False
+            lblSourceTestResult.Text = "Connection Failed"
+            cboSourceTable.Enabled = False
+            btnGetData.Enabled = False
             MsgBox("Test Error" & ex.ToString)
         End Try
     End Sub
 
     Private Sub btnTestDestConn_Click(sender As Object, e As EventArgs) Handles btnTestDestConn.Click
         Try
-            cnDestin = New SqlClient.SqlConnection(String.Format(fmt_connection, txtDestServer.Text, txtDestDB.Text, txtDestUserID.Text, txtDestPW.Text))
+            cnDestin = New SqlClient.SqlConnection(New SqlClient.SqlConnectionStringBuilder(String.Format(fmt_connection, "", "", "", "")) With {.DataSource = txtDestServer.Text, .InitialCatalog = txtDestDB.Text, .UserID = txtDestUserID.Text, .Password = txtDestPW.Text}.ConnectionString)
             cnDestin.Open()
 
             If cnDestin.State = ConnectionState.Open Then
@@ -76,6 +80,9 @@ Public Class frmTableCopy
                 btnInsertData.Enabled = False
             End If
         Catch ex As Exception
+            DestinConnected = False
+            lblDestinTestResult.Text = "Connection Failed"
+            btnInsertData.Enabled = False
             MsgBox("Test Error" & ex.ToString)
         End Try
 

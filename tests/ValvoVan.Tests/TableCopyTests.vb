@@ -45,7 +45,8 @@ Public Class TableCopyTests
 
     <Fact>
     Public Sub SourceTestPassesAndEnablesTheTableList()
-        Assert.Null(TestSource("NORVOVIKArmory"))
+        ' A ";" in the password is part of the password, not the end of a connection string key.
+        Assert.Null(TestSource("NORVOVIKArmory", "se;cret"))
         Assert.Equal("Connection Passed", Find(Of Label)("lblSourceTestResult").Text)
         Assert.True(Find(Of ComboBox)("cboSourceTable").Enabled)
         Assert.True(Find(Of Button)("btnGetData").Enabled)
@@ -53,19 +54,28 @@ Public Class TableCopyTests
 
     <Fact>
     Public Sub SourceTestOfAnUnknownDatabaseShowsTheServerMessage()
+        TestSource("NORVOVIKArmory")
         Dim message = TestSource("NoSuchArmory")
         Assert.StartsWith("Test Error", message)
         Assert.Contains("Cannot open database ""NoSuchArmory"" requested by the login. The login failed.", message)
-        Assert.NotEqual("Connection Passed", Find(Of Label)("lblSourceTestResult").Text)
+        Assert.Equal("Connection Failed", Find(Of Label)("lblSourceTestResult").Text)
         Assert.False(Find(Of ComboBox)("cboSourceTable").Enabled)
         Assert.False(Find(Of Button)("btnGetData").Enabled)
     End Sub
 
     <Fact>
     Public Sub DestinationTestPassesAndEnablesInsertData()
-        Assert.Null(TestDestination())
+        Assert.Null(TestDestination("NORVOVIKArmory", "se;cret"))
         Assert.Equal("Connection Passed", Find(Of Label)("lblDestinTestResult").Text)
         Assert.True(Find(Of Button)("btnInsertData").Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub DestinationTestOfAnUnknownDatabaseDisablesInsertData()
+        TestDestination()
+        Assert.StartsWith("Test Error", TestDestination("NoSuchArmory"))
+        Assert.Equal("Connection Failed", Find(Of Label)("lblDestinTestResult").Text)
+        Assert.False(Find(Of Button)("btnInsertData").Enabled)
     End Sub
 
     <Fact>
@@ -133,16 +143,17 @@ Public Class TableCopyTests
         Next
     End Sub
 
-    Private Function TestSource(database As String) As String
+    Private Function TestSource(database As String, Optional password As String = "secret") As String
         Find(Of TextBox)("txtSourceServer").Text = sourceServer
         Find(Of TextBox)("txtSourceDB").Text = database
-        Find(Of TextBox)("txtSourcePW").Text = "secret"
+        Find(Of TextBox)("txtSourcePW").Text = password
         Return Click("btnTestSourceConn")
     End Function
 
-    Private Function TestDestination() As String
+    Private Function TestDestination(Optional database As String = "NORVOVIKArmory", Optional password As String = "secret") As String
         Find(Of TextBox)("txtDestServer").Text = destServer
-        Find(Of TextBox)("txtDestPW").Text = "secret"
+        Find(Of TextBox)("txtDestDB").Text = database
+        Find(Of TextBox)("txtDestPW").Text = password
         Return Click("btnTestDestConn")
     End Function
 
