@@ -28,7 +28,7 @@ Public Class frmTableCopy
 
     ' Basic Data Adapter
     Dim daSource As SqlClient.SqlDataAdapter
-    Dim SourcedConnected As Boolean = False
+    Dim SourceConnected As Boolean = False
     Dim DestinConnected As Boolean = True
 
     Dim WorkingTable As String = String.Empty
@@ -42,7 +42,7 @@ Public Class frmTableCopy
             cnSource.Open()
 
             If cnSource.State = ConnectionState.Open Then
-                SourcedConnected = True
+                SourceConnected = True
                 lblSourceTestResult.Text = "Connection Passed"
                 cboSourceTable.Enabled = True
                 btnGetData.Enabled = True
@@ -50,13 +50,13 @@ Public Class frmTableCopy
                 ' later.
                 cnSource.Close()
             Else
-                SourcedConnected = False
+                SourceConnected = False
                 lblSourceTestResult.Text = "Connection Failed"
                 cboSourceTable.Enabled = False
                 btnGetData.Enabled = False
             End If
         Catch ex As Exception
-            SourcedConnected = False
+            SourceConnected = False
             lblSourceTestResult.Text = "Connection Failed"
             cboSourceTable.Enabled = False
             btnGetData.Enabled = False
