@@ -91,7 +91,7 @@ Public Class frmTableCopy
     Private Sub cboSourceTable_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboSourceTable.SelectedIndexChanged
         ' Both Get Data and Insert Data branch on this name. Changing the selection between them
         ' makes Insert read a table that Get Data did not fill.
-        WorkingTable = cboSourceTable.Text.ToString()
+        WorkingTable = cboSourceTable.Text
     End Sub
 
     Private Sub btnGetData_Click(sender As Object, e As EventArgs) Handles btnGetData.Click
@@ -108,7 +108,6 @@ Public Class frmTableCopy
             ' DropDownList, so only the five listed names can reach here. With no selection the
             ' statement is incomplete and Fill raises an error, which the Catch shows.
             daSource = New SqlClient.SqlDataAdapter(String.Format(fmt_CmdSelect, WorkingTable), cnSource)
-            daSource.SelectCommand.Connection = cnSource
 
             ' Each Case must match a combo item exactly. Any other name leaves RowsAffected at 0.
             Select Case WorkingTable
@@ -142,7 +141,7 @@ Public Class frmTableCopy
             End Select
 
             ' Tag holds the format text, so 42 rows gives "Rows Selected 42".
-            lblRowsSelected.Text = String.Format(lblRowsSelected.Tag.ToString(), RowsAffected.ToString())
+            lblRowsSelected.Text = String.Format(lblRowsSelected.Tag.ToString(), RowsAffected)
         Catch ex As Exception
             MsgBox("Test Error" & ex.ToString)
         End Try
@@ -247,7 +246,7 @@ Public Class frmTableCopy
             End Select
 
             ' Tag holds the format text, so 42 inserts give "Rows Inserted 42".
-            lblRowsAffected.Text = String.Format(lblRowsAffected.Tag.ToString(), RowsAffected.ToString())
+            lblRowsAffected.Text = String.Format(lblRowsAffected.Tag.ToString(), RowsAffected)
         Catch ex As Exception
             MsgBox("Test Error" & ex.ToString)
         End Try
